@@ -81,7 +81,7 @@ Public Class OrdersTests
         Assert.Equal(7, copy.OrderID)
         Assert.Equal("VINET", copy.CustomerID)
         Assert.Equal(made.OrderDate, copy.OrderDate)
-        Assert.Equal(32.38D, copy.Freight)
+        Assert.Equal(32.38D, copy.Freight.Value)
         Assert.Equal("France", copy.ShipCountry)
     End Sub
 
